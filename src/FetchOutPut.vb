@@ -401,7 +401,7 @@ Public Class FetchOutPut
     ''' <summary>
     ''' Errors are swallowed so that every later release still runs.
     ''' </summary>
-    Private Sub releaseObject(ByVal obj As Object)
+    Friend Shared Sub releaseObject(ByVal obj As Object)
 
         Try
             System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)

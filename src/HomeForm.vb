@@ -350,7 +350,7 @@ Public Class HomeForm
                                 CType(oTrans.oVariance, Decimal), _
                                 CType(oGeo.oSelectedRatio, Decimal), _
                                 CType(oTrans.oAdvSelectedRatio, Decimal), _
-                                CType(oTrans.oDiffSelectedRatio, Decimal), _
+                                oTrans.oDiffSelectedRatio, _
                                CType(oTrans.oSopSelectedRatio, Decimal), _
                                True, _
                                 CType(oInject.rbFlushingMode.Checked, Boolean))
@@ -360,7 +360,7 @@ Public Class HomeForm
                                          CType(oTrans.oVariance, Decimal), _
                                          CType(oGeo.oSelectedRatio, Decimal), _
                                          CType(oTrans.oAdvSelectedRatio, Decimal), _
-                                         CType(oTrans.oDiffSelectedRatio, Decimal), _
+                                         oTrans.oDiffSelectedRatio, _
                                         CType(oTrans.oSopSelectedRatio, Decimal), _
                                         CType(oInject.rbInstantaneousInjection.Checked, Boolean), _
                                          CType(oInject.rbFlushingMode.Checked, Boolean))
@@ -882,7 +882,8 @@ Public Class HomeForm
 
 #Region "Form"
     Private Sub HomeForm_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
-
+        ' ConsentForm, the application's main form, is only hidden; closing it ends the program.
+        ConsentForm.Close()
 
     End Sub
 
