@@ -4,8 +4,7 @@ Public Class StartTests
     <Fact>
     Public Sub DisclaimerAgreeEnablesOkAndOpensMainMenuDisagreeDisablesOk()
         Ui.Run(Sub()
-                   Dim oConsent As ConsentForm = UserInterface.My.MyProject.Forms.ConsentForm
-                   oConsent.Show()
+                   Dim oConsent As ConsentForm = ShowDisclaimer()
                    Assert.False(oConsent.btnOk.Enabled)
                    oConsent.btnRBAgree.Checked = True
                    Assert.True(oConsent.btnOk.Enabled)

@@ -19,15 +19,25 @@ Public Module Steps
     Public ReadOnly NoResults As New Sample With {.Advection = "1.0", .Peclet = "Infinity", .Sorption = "5"}
 
     ''' <summary>
-    ''' Closes whatever an earlier test left open, then shows the Disclaimer, chooses I Agree and OK.
+    ''' Disposes whatever an earlier test left, shown or hidden, and shows a new Disclaimer.
     ''' </summary>
-    Public Function OpenMainMenu() As HomeForm
+    Public Function ShowDisclaimer() As ConsentForm
         For Each oForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             oForm.Dispose()
         Next
+        UserInterface.My.MyProject.Forms.HomeForm.Dispose()
+        UserInterface.My.MyProject.Forms.ConsentForm.Dispose()
         Ui.Messages.Clear()
         Dim oConsent As ConsentForm = UserInterface.My.MyProject.Forms.ConsentForm
         oConsent.Show()
+        Return oConsent
+    End Function
+
+    ''' <summary>
+    ''' The Disclaimer, I Agree and OK.
+    ''' </summary>
+    Public Function OpenMainMenu() As HomeForm
+        Dim oConsent As ConsentForm = ShowDisclaimer()
         oConsent.btnRBAgree.Checked = True
         oConsent.btnOk.PerformClick()
         Return UserInterface.My.MyProject.Forms.HomeForm
