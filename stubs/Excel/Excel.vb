@@ -3,7 +3,6 @@
 ' work to NPOI. An .xlsx or .xls file opens as that workbook; an empty file as a new workbook with
 ' one sheet, of the kind its name asks for; any other file as plain text, one sheet named after the
 ' file with a line a row in column A. Save writes each back in its own format.
-Imports System.Collections
 Imports System.Globalization
 Imports System.IO
 Imports System.Text.RegularExpressions
