@@ -9,9 +9,9 @@ Public Class AquiferGeneralData
 
     ''' <summary>
     ''' Returns the box's value when it is positive. A rejected or unparsable entry keeps the previous
-    ''' value; only an empty box resets it to zero.
+    ''' value; only an empty box resets it to zero. InjectionModes checks its duration with it too.
     ''' </summary>
-    Private Function PositiveEntry(ByVal tbEntry As TextBox, ByVal previous As Decimal) As Decimal
+    Friend Shared Function PositiveEntry(ByVal tbEntry As TextBox, ByVal previous As Decimal) As Decimal
         Dim testvalue As Decimal = 0
         If String.IsNullOrEmpty(tbEntry.Text) Then
             Return 0

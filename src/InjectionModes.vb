@@ -16,28 +16,8 @@ Public Class InjectionModes
         Star1.ForeColor = If(rbContinuousInjection.Checked, Color.FromArgb(192, 192, 0), Color.LightGray)
     End Sub
 
-    ''' <summary>
-    ''' Runs on Validating. A rejected or unparsable entry keeps the previous duration; an empty box
-    ''' resets it to 0.
-    ''' </summary>
     Private Sub tbYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbYear.Validating
-        Dim years As Decimal = 0
-        If Not String.IsNullOrEmpty(tbYear.Text) Then
-            Try
-                years = CDec(tbYear.Text)
-                If years > 0 Then
-                    oYear = years
-                    tbYear.BackColor = Color.Empty
-                Else
-                    MessageBox.Show("Duration of the injection must be positive.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    tbYear.BackColor = Color.Yellow
-                End If
-            Catch ex As Exception
-                MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End Try
-        Else
-            oYear = 0
-        End If
+        oYear = AquiferGeneralData.PositiveEntry(tbYear, oYear)
     End Sub
 
     Private Sub btComplete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btComplete.Click
