@@ -940,8 +940,9 @@ Public Class HomeForm
 
 
         ' Disposing the sub-forms raises their Disposed handlers, which hide the check marks. The
-        ' button handlers then create new forms because IsDisposed is True. Exceptions from
-        ' Dispose are ignored, and the controls above are already reset.
+        ' button handlers then create new forms because IsDisposed is True. The wide plume alone is
+        ' made anew below, since Run reads its answer (No until Yes is chosen) even when its step is
+        ' skipped. Exceptions from Dispose are ignored, and the controls above are already reset.
         Try
             oAqui.Dispose()
             oGeo.Dispose()
@@ -952,6 +953,7 @@ Public Class HomeForm
         Catch ex As Exception
 
         End Try
+        oPlume = New WidePlume
 
     End Sub
 

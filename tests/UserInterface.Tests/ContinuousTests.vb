@@ -49,4 +49,19 @@ Public Class ContinuousTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AfterResetARunThatSkipsWidePlumeIsNotRescaledByTheEarlierPlume()
+        Ui.Run(Sub()
+                   Dim oHome As HomeForm = RunSample(Positive, Function(f) f.rbFirstDays, timesDefault:=2)
+                   Assert.Equal("90%", TableRows(oHome)(0).Item1)
+                   oHome.btnRefresh.PerformClick()
+                   EnterAquiferGeometryTransport(oHome, Positive)
+                   EnterInjection(oHome, Function(f) f.rbInstantaneousInjection)
+                   EnterOutput(oHome, Function(f) f.rbFirstDays)
+                   oHome.btnOk.PerformClick()
+                   Assert.Empty(Ui.Messages)
+                   Assert.Equal("80%", TableRows(oHome)(0).Item1)
+               End Sub)
+    End Sub
+
 End Class
