@@ -169,10 +169,9 @@ Public Class ContinuousInjection
 		Dim oInputPath As String = String.Format("{0}\{1}", oActionPath, "input.dat")
 		Dim oResidualsPath As String = String.Format("{0}\{1}", oActionPath, "residuals.zip")
 		
-		' File.Copy without overwrite throws if the target already exists. Execute's Catch then
-		' shows the error and the later steps are skipped.
-		File.Copy(String.Format("{0}\{1}", oSourcePath, "input.dat"), String.Format("{0}\{1}", oActionPath, "input.dat"))
-		File.Copy(String.Format("{0}\{1}", oSourcePath, "residuals.zip"), String.Format("{0}\{1}", oActionPath, "residuals.zip"))
+		' Files an earlier run left behind are overwritten.
+		File.Copy(String.Format("{0}\{1}", oSourcePath, "input.dat"), String.Format("{0}\{1}", oActionPath, "input.dat"), True)
+		File.Copy(String.Format("{0}\{1}", oSourcePath, "residuals.zip"), String.Format("{0}\{1}", oActionPath, "residuals.zip"), True)
 	End Sub
 	
 	Private Function CheckInputAndResiduals() As Boolean

@@ -62,14 +62,17 @@ Public Class ExcelMasterSheet
 
         i = 2
 
-        ' Scans columns 2 to 100, and every matching column raises its own message box.
+        ' Scans columns 2 to 100, and every matching column raises its own message box; the last
+        ' match is returned. A percentile with no row leaves the result at zero.
         For i = 2 To 100
-            If oAbRatio = xlsheet.Cells(1, i).value _
+            If Rwall > 0 _
+                AndAlso oAbRatio = xlsheet.Cells(1, i).value _
                 AndAlso oKikbRatio = xlsheet.Cells(2, i).value _
                 AndAlso oPecletNumber = xlsheet.Cells(3, i).value _
                 AndAlso oRiRbRatio = xlsheet.Cells(4, i).value Then
 
                 MsgBox(xlsheet.Cells(Rwall, i).value)
+                result = xlsheet.Cells(Rwall, i).value
 
             End If
         Next
@@ -77,6 +80,9 @@ Public Class ExcelMasterSheet
         ' Closing the workbook and quitting Excel ends the instance started above.
         xlbook.Close()
         xlapp.Quit()
+        FetchOutPut.releaseObject(xlapp)
+        FetchOutPut.releaseObject(xlbook)
+        FetchOutPut.releaseObject(xlsheet)
 
         Return result
     End Function

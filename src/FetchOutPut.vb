@@ -140,6 +140,8 @@ Public Class FetchOutPut
                 workbook1.Save()
                 workbook1.Close()
                 excelObj1.Quit()
+                releaseObject(excelObj1)
+                releaseObject(workbook1)
             End If
 
         End If
@@ -234,6 +236,8 @@ Public Class FetchOutPut
                 workbook1.Save()
                 workbook1.Close()
                 excelObj1.Quit()
+                releaseObject(excelObj1)
+                releaseObject(workbook1)
             End If
         End If
         workbook.Save()
@@ -253,11 +257,8 @@ Public Class FetchOutPut
 
         ' When no .dat output exists, nothing is read and the lists are left unchanged.
         If (File.Exists(sDatFilePath) = True) Then
-            ' The .dat is copied to .xls only when no .xls exists yet, so an .xls from an earlier
-            ' run is reused as it is.
-            If (File.Exists(sExcelSheetPath) = False) Then
-                File.Copy(sDatFilePath, sExcelSheetPath)
-            End If
+            ' The .dat is copied over any .xls an earlier run left.
+            File.Copy(sDatFilePath, sExcelSheetPath, True)
 
             Dim excelObj As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
             excelObj.Visible = False
@@ -298,9 +299,7 @@ Public Class FetchOutPut
         Dim sExcelSheetPath As String = String.Format("{0}\{1}\{2}.xls", oCurDir, "ContinuousInjection", "MassFluxCummulativeEnd")
 
         If (File.Exists(sDatFilePath) = True) Then
-            If (File.Exists(sExcelSheetPath) = False) Then
-                File.Copy(sDatFilePath, sExcelSheetPath)
-            End If
+            File.Copy(sDatFilePath, sExcelSheetPath, True)
 
             Dim excelObj As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
             excelObj.Visible = False

@@ -23,6 +23,11 @@ Public Class GeologicalStructure
                     ' entrybk is never assigned, so this sets Color.Empty, which restores the
                     ' default background after an earlier yellow warning.
                     tblong.BackColor = entrybk
+                    ' A short semiaxis already accepted is checked again, and the ratio updated,
+                    ' against the new long one.
+                    If oShortIncln > 0 Then
+                        tbShort_TextChanged(tbShort, e)
+                    End If
                 Else
                     MessageBox.Show("Inclusion's long semiaxis Value is invalid, and must be positive.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     tblong.BackColor = Color.Yellow
@@ -69,8 +74,8 @@ Public Class GeologicalStructure
 
     Private Sub tbShort_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbShort.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' This path only parses the value; the ratio is shown only when both values are
-            ' positive.
+            ' This path stores the value only when it is positive and not above the long one; the
+            ' ratio is shown only when both values are positive.
             Input_oShortIncln()
 
             If oLongIncln > 0 And oShortIncln > 0 Then
@@ -87,7 +92,9 @@ Public Class GeologicalStructure
         If Not String.IsNullOrEmpty(tbShort.Text) Then
             Try
                 testvalue = CDec(tbShort.Text)
-                oShortIncln = testvalue
+                If testvalue > 0 And testvalue <= oLongIncln Then
+                    oShortIncln = testvalue
+                End If
             Catch tryentry
                 MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -495,11 +495,12 @@ Public Class HomeForm
     Private Sub CleanExecutedFiles()
         Dim curDir As String = Directory.GetCurrentDirectory
         ' The batch file is started with ContinuousInjection as the working directory, and Shell
-        ' returns without waiting for it. Going back through ContinuousInjection\.. restores the
-        ' directory, so the next GetCurrentDirectory call gives the same base path.
+        ' waits for it, so it cannot remove a new run's files. Going back through
+        ' ContinuousInjection\.. restores the directory, so the next GetCurrentDirectory call gives
+        ' the same base path.
         ChDir(String.Format("{0}\{1}", curDir, "ContinuousInjection"))
         Dim bat As String = String.Format("{0}\{1}\{2}.bat", curDir, "ContinuousInjection", "CleanMe")
-        Shell(bat, AppWinStyle.MinimizedFocus, False)
+        Shell(bat, AppWinStyle.MinimizedFocus, True)
         ' back
         ChDir(String.Format("{0}\{1}\{2}", curDir, "ContinuousInjection", ".."))
     End Sub
@@ -528,7 +529,9 @@ Public Class HomeForm
 
             ' apply dimension to result
             'make sure first point over the axis
-            If oFetchOutPut.xCords(0) >= 0 Then
+            If oFetchOutPut.xCords.Count = 0 Then
+                ' Nothing was found: Graph and PopulateGrid below say so.
+            ElseIf oFetchOutPut.xCords(0) >= 0 Then
                 'y values apply the following formula: (1 - ratio) + (coord for y * ratio)
                 For i = 0 To oFetchOutPut.yCords.Count - 1
                     ' Points with x ≥ 0 are lifted so this part of the curve runs from 1 - ratio
@@ -816,9 +819,9 @@ Public Class HomeForm
             For x = 0 To Values.Count - 1
                 ' Values are changed in place with the same shift and scale as the chart x values,
                 ' and the format rounds them to 7 decimals.
-                Values(x) = CType(Format((Values(x) + resultSum) * resultFactor, "#.#######"), Decimal)
+                Values(x) = CType(Format((Values(x) + resultSum) * resultFactor, "0.#######"), Decimal)
                 If oOutPut.oFirstGW = True OrElse oOutPut.oSecondGW = True Then
-                    Values(x) = CType(Format(Values(x) * flux, "#.#######"), Decimal)
+                    Values(x) = CType(Format(Values(x) * flux, "0.#######"), Decimal)
                 End If
 
             Next x

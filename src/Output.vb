@@ -103,7 +103,7 @@ Public Class OutPut
 
     ''' <summary>
     ''' Runs on Validating, when focus leaves the box. Zero, negative or non-numeric input shows a
-    ''' message and keeps the previous oDistance. Empty input resets oDistance to 0.
+    ''' message and, like empty input, resets oDistance to 0.
     ''' </summary>
     Private Sub tbDistance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDistance.Validating
         Dim dist As Decimal = 0
@@ -116,9 +116,11 @@ Public Class OutPut
                 Else
                     MessageBox.Show("Distance value must be positive.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     tbDistance.BackColor = Color.Yellow
+                    oDistance = Nothing
                 End If
             Catch ex As Exception
                 MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                oDistance = Nothing
             End Try
         Else
             tbDistance.Text = Nothing

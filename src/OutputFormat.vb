@@ -17,6 +17,10 @@ Public Class OutputFormat
 
 
     Private Sub btnComplete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComplete.Click
+        If oCleanUp = False And oTravel = False And oTravelCum = False And oStats = False Then
+            MessageBox.Show("Please Select an option.", "Validation!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         ' A percentage of 0 means no list item was picked, since no list entry maps to 0; the
         ' other result types need no percentage.
         If oCleanUp = True AndAlso oPercent = 0 Then
@@ -86,7 +90,7 @@ Public Class OutputFormat
         End If
     End Sub
 
-    Private Sub OutputFormat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OutputFormat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         cbPercent.Enabled = False
     End Sub
 

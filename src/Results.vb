@@ -17,8 +17,8 @@ Public Class Results
         ' throws.
         Dim maxx As Integer = xCords.Item(100)
 
-        Dim miny As Integer = yCords.Item(0)
-        Dim maxy As Integer = yCords.Item(100)
+        Dim miny As Decimal = yCords.Item(0)
+        Dim maxy As Decimal = yCords.Item(100)
 
         ' Step is a power of ten, and never zero, so the Mod below is safe.
         Dim xInterval As Integer = GetXInterval(maxx)

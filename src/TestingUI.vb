@@ -26,7 +26,7 @@ Public Class TestingUI
         Next
 
         Dim startNum As Integer = CInt(xCords.Item(0))
-        Dim endNum As Integer = CInt(xCords.Item(100))
+        Dim endNum As Integer = CInt(xCords.Item(xCords.Count - 1))
         Dim rangeMin As Integer = 0
         Dim rangeMax As Integer = 1
         Dim interval As Integer
@@ -219,12 +219,11 @@ Public Class TestingUI
 
             Next
 
-            ' Two points at x = 0 go in front. The second copies y(0), which is already the
-            ' inserted 0, so both are (0, 0).
+            ' Two points at x = 0 go in front, a vertical step from 0 up to 1 - r.
             graph1.xCords.Insert(0, 0)
             graph1.yCords.Insert(0, 0)
             graph1.xCords.Insert(1, 0)
-            graph1.yCords.Insert(1, graph1.yCords.Item(0))
+            graph1.yCords.Insert(1, 1 - oRatio)
 
         ElseIf graph1.xCords.Item(graph1.xCords.Count - 1) <= 0 Then
             Dim b1, newPercentv2 As Integer
@@ -270,12 +269,12 @@ Public Class TestingUI
                     graph1.oPercentValues.RemoveAt(newPoint)
                 End If
             Next
-            ' Two x = 0 points go before the first positive x. Both take the y of the point just
-            ' before it, because the second copies the first inserted value.
+            ' Two x = 0 points go before the first positive x: the first takes the y of the point
+            ' just before it, and the second is 1 - r higher.
             graph1.xCords.Insert(oZeroPercentValue, 0)
             graph1.yCords.Insert(oZeroPercentValue, graph1.yCords.Item(oZeroPercentValue - 1))
             graph1.xCords.Insert(oZeroPercentValue + 1, 0)
-            graph1.yCords.Insert(oZeroPercentValue + 1, graph1.yCords.Item(oZeroPercentValue))
+            graph1.yCords.Insert(oZeroPercentValue + 1, graph1.yCords.Item(oZeroPercentValue) + (1 - oRatio))
 
         End If
         oGraphData = New GraphData(graph1.xCords, graph1.yCords)
@@ -295,8 +294,12 @@ Public Class TestingUI
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim sdec As Decimal = CDec(Me.dec.Text)
-        ' "#.#####" keeps up to five decimals and no leading zero, so 0.5 shows ".5".
-        MsgBox(Format(sdec, "#.#####"))
+        Try
+            Dim sdec As Decimal = CDec(Me.dec.Text)
+            ' "#.#####" keeps up to five decimals and no leading zero, so 0.5 shows ".5".
+            MsgBox(Format(sdec, "#.#####"))
+        Catch ex As Exception
+            MessageBox.Show("Invalid Entry! Please Retry!", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 End Class

@@ -75,6 +75,35 @@ Public Class InputStepTests
     End Sub
 
     <Fact>
+    Public Sub GeometryKeepsTheRatioInStepWithBothSemiaxesAndRefusesAShortOneAboveTheLong()
+        Ui.Run(Sub()
+                   Dim oHome As HomeForm = OpenMainMenu()
+                   oHome.btnGeo.Enabled = True
+                   oHome.btnGeo.PerformClick()
+                   Dim oGeo As GeologicalStructure = oHome.oGeo
+                   Enter(oGeo, oGeo.tblong, "5")
+                   Enter(oGeo, oGeo.tbShort, "2")
+                   oGeo.tblong.Text = "4"
+                   Raise(oGeo.tblong, "OnValidating", New ComponentModel.CancelEventArgs())
+                   Assert.Equal("a/b ratio: 2.0000", oGeo.lbRatio.Text)
+                   Assert.Empty(Ui.Messages)
+
+                   oGeo.tblong.Text = "1"
+                   Raise(oGeo.tblong, "OnValidating", New ComponentModel.CancelEventArgs())
+                   Assert.Equal(Color.Yellow, oGeo.tbShort.BackColor)
+                   Assert.Single(Ui.Messages)
+                   Assert.StartsWith("Inclusion's short semiaxis value is invalid.", Ui.Messages(0))
+
+                   oGeo.tblong.Text = "4"
+                   Raise(oGeo.tblong, "OnValidating", New ComponentModel.CancelEventArgs())
+                   oGeo.tbShort.Text = "8"
+                   Raise(oGeo.tbShort, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                   Assert.Equal(2D, oGeo.oShortIncln)
+                   Assert.Equal("a/b ratio: 2.0000", oGeo.lbRatio.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CompleteRefusesMissingOrInvalidRequiredInput()
         Ui.Run(Sub()
                    Dim oHome As HomeForm = OpenMainMenu()
@@ -98,6 +127,19 @@ Public Class InputStepTests
                    oHome.oInject.btComplete.PerformClick()
                    Assert.Equal({"Please select an injection mode.", "Please enter a positive duration of the injection."}, Ui.Messages)
                    Assert.False(oHome.cb4.Visible)
+
+                   ' A distance replaced by an invalid one is not kept.
+                   Ui.Messages.Clear()
+                   oHome.btnResult.Enabled = True
+                   oHome.btnResult.PerformClick()
+                   Dim oOutPut As OutPut = oHome.oOutPut
+                   oOutPut.rbSecond.Checked = True
+                   oOutPut.rbSecondDays.Checked = True
+                   Enter(oOutPut, oOutPut.tbDistance, "30")
+                   Enter(oOutPut, oOutPut.tbDistance, "-5")
+                   oOutPut.btComplete.PerformClick()
+                   Assert.Equal({"Distance value must be positive.", "Please enter a valid value for distance."}, Ui.Messages)
+                   Assert.False(oHome.cb6.Visible)
                End Sub)
     End Sub
 

@@ -49,6 +49,14 @@ Public Module Steps
     End Sub
 
     ''' <summary>
+    ''' Raises one box's own event, as a user does who presses a key in it (OnKeyDown) or leaves
+    ''' it (OnValidating), where Enter validates every box of the form.
+    ''' </summary>
+    Public Sub Raise(ByVal oBox As TextBox, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oBox, {args})
+    End Sub
+
+    ''' <summary>
     ''' q 0.1 m/d, n 0.3, ρ 1.6, a 2 m, b 2 m, K 0.5 and Khb 50 m/d, Deff 0.0005 m²/d, Kd 0.5 and
     ''' Kdb 0 mL/gr, σ² 2 and the sample's menu choices.
     ''' </summary>
