@@ -60,15 +60,15 @@ Public Class FetchOutPut
 
         ' One column per run after a label column. Run 1 is in column 2 and run 2999 in column
         ' 3000. From 3000 the offset changes, so run 3001 is in column 1934.
-        If (oEntity.oSimuationNum < 3000) Then
-            colNum = oEntity.oSimuationNum + 1
-        ElseIf (oEntity.oSimuationNum >= 3000) Then
-            colNum = oEntity.oSimuationNum - 1067
+        If (oEntity.oSimulationNum < 3000) Then
+            colNum = oEntity.oSimulationNum + 1
+        ElseIf (oEntity.oSimulationNum >= 3000) Then
+            colNum = oEntity.oSimulationNum - 1067
         End If
 
         ' Row 1 holds the run number. If it does not match, nothing is read and the lists stay as
         ' they were.
-        If (oEntity.oSimuationNum = worksheet.Cells(1, colNum).value) Then
+        If (oEntity.oSimulationNum = worksheet.Cells(1, colNum).value) Then
             ' Rows 3 to 23 hold 21 fraction rows. Column 1 holds the percent labels.
             For z As Integer = 3 To 23
                 oPercentsColumn.Add(worksheet.Cells(z, 1).value)
@@ -94,15 +94,15 @@ Public Class FetchOutPut
         Dim x As Integer
         Dim colNum As Integer = 0
 
-        If (oEntity.oSimuationNum < 3000) Then
-            colNum = oEntity.oSimuationNum + 1
-        ElseIf (oEntity.oSimuationNum >= 3000) Then
-            colNum = oEntity.oSimuationNum - 1067
+        If (oEntity.oSimulationNum < 3000) Then
+            colNum = oEntity.oSimulationNum + 1
+        ElseIf (oEntity.oSimulationNum >= 3000) Then
+            colNum = oEntity.oSimulationNum - 1067
         End If
 
         ' The source workbook is only checked against the run number here. The exported data comes
         ' from the arguments.
-        If (oEntity.oSimuationNum = worksheet.Cells(1, colNum).value) Then
+        If (oEntity.oSimulationNum = worksheet.Cells(1, colNum).value) Then
             Dim oPath As String = Me.Export()
 
             ' An empty path means the dialog was cancelled, so nothing is written.
@@ -165,14 +165,14 @@ Public Class FetchOutPut
 
         ' Two columns per run, x then y. Run 1 uses columns 1 and 2, and run 5 uses columns 9 and
         ' 10. From 3000 on, run 3001 starts at column 3865 and run 3002 at column 3867.
-        If (oEntity.oSimuationNum < 3000) Then
-            colNum = 2 * oEntity.oSimuationNum - 1
-        ElseIf (oEntity.oSimuationNum >= 3000) Then
-            colNum = 2 * (oEntity.oSimuationNum - 3001) + (2 * 1932 + 1)
+        If (oEntity.oSimulationNum < 3000) Then
+            colNum = 2 * oEntity.oSimulationNum - 1
+        ElseIf (oEntity.oSimulationNum >= 3000) Then
+            colNum = 2 * (oEntity.oSimulationNum - 3001) + (2 * 1932 + 1)
         End If
 
         ' The run number sits in row 1 of the x column.
-        If (oEntity.oSimuationNum = worksheet.Cells(1, colNum).value) Then
+        If (oEntity.oSimulationNum = worksheet.Cells(1, colNum).value) Then
             For z As Integer = 3 To sMaxCumRows
                 xCords.Add(worksheet.Cells(z, colNum).value)
                 yCords.Add(worksheet.Cells(z, colNum + 1).value)
@@ -197,13 +197,13 @@ Public Class FetchOutPut
         Dim x As Integer
         Dim colNum As Integer = 0
 
-        If (oEntity.oSimuationNum < 3000) Then
-            colNum = 2 * oEntity.oSimuationNum - 1
-        ElseIf (oEntity.oSimuationNum >= 3000) Then
-            colNum = 2 * (oEntity.oSimuationNum - 3001) + (2 * 1932 + 1)
+        If (oEntity.oSimulationNum < 3000) Then
+            colNum = 2 * oEntity.oSimulationNum - 1
+        ElseIf (oEntity.oSimulationNum >= 3000) Then
+            colNum = 2 * (oEntity.oSimulationNum - 3001) + (2 * 1932 + 1)
         End If
 
-        If (oEntity.oSimuationNum = worksheet.Cells(1, colNum).value) Then
+        If (oEntity.oSimulationNum = worksheet.Cells(1, colNum).value) Then
             Dim oPath As String = Me.Export()
 
             If String.IsNullOrEmpty(oPath) Then
@@ -371,10 +371,10 @@ Public Class FetchOutPut
         Dim colNum As Integer = 0
         ' Unlike the flux workbooks, there is no offset for runs from 3000. Run n is always read
         ' from column n + 1.
-        colNum = oEntity.oSimuationNum + 1
+        colNum = oEntity.oSimulationNum + 1
         ' If the header does not match, a new OutPutObj is returned with its fields left at their
         ' defaults.
-        If (oEntity.oSimuationNum = worksheet.Cells(1, colNum).value) Then
+        If (oEntity.oSimulationNum = worksheet.Cells(1, colNum).value) Then
             ' Rows 2 to 5 map one-to-one onto or2 to or5.
             oStats.or2 = worksheet.Cells(2, colNum).value
             oStats.or3 = worksheet.Cells(3, colNum).value

@@ -22,13 +22,13 @@ Public Class OutPutObj
     Public or3 As Decimal = 0
     Public or4 As Decimal = 0
     Public or5 As Decimal = 0
-    Public oSimuationNum As Integer = 0
+    Public oSimulationNum As Integer = 0
 
     Public Sub New()
 
     End Sub
     Public Sub New(ByVal SimulationNumber As Integer)
-        Me.oSimuationNum = SimulationNumber
+        Me.oSimulationNum = SimulationNumber
     End Sub
     Public Sub New(ByVal R1 As Decimal, ByVal R2 As Decimal, ByVal R3 As Decimal, ByVal R4 As Decimal, ByVal R5 As Decimal)
         Me.or1 = R1

@@ -19,7 +19,7 @@ Public Class OutPut
     ''' </summary>
     Public oLongInclusion As Decimal = 0
     Public oDistance As Decimal = 0 'Distance between Source to Receptor.
-    Public oFulshingFlag As Boolean
+    Public oFlushingFlag As Boolean
 
     ''' <summary>
     ''' Switching the reference fires CheckedChanged on both radio buttons, so this runs twice. Each

@@ -96,50 +96,50 @@ Public Class OutputFormat
 
     Private Sub cbPercent_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPercent.SelectedIndexChanged
         ' Each string must match a cbPercent entry exactly, or oPercent keeps its previous value.
-        Dim oPercertage As Object = cbPercent.SelectedItem
-        If oPercertage = "80%" Then
+        Dim oPercentage As Object = cbPercent.SelectedItem
+        If oPercentage = "80%" Then
             oPercent = 80.0
-        ElseIf oPercertage = "82%" Then
+        ElseIf oPercentage = "82%" Then
             oPercent = 82.0
-        ElseIf oPercertage = "84%" Then
+        ElseIf oPercentage = "84%" Then
             oPercent = 84.0
-        ElseIf oPercertage = "86%" Then
+        ElseIf oPercentage = "86%" Then
             oPercent = 86.0
-        ElseIf oPercertage = "88%" Then
+        ElseIf oPercentage = "88%" Then
             oPercent = 88.0
-        ElseIf oPercertage = "90%" Then
+        ElseIf oPercentage = "90%" Then
             oPercent = 90.0
-        ElseIf oPercertage = "91%" Then
+        ElseIf oPercentage = "91%" Then
             oPercent = 91.0
-        ElseIf oPercertage = "92%" Then
+        ElseIf oPercentage = "92%" Then
             oPercent = 92.0
-        ElseIf oPercertage = "93%" Then
+        ElseIf oPercentage = "93%" Then
             oPercent = 93.0
-        ElseIf oPercertage = "94%" Then
+        ElseIf oPercentage = "94%" Then
             oPercent = 94.0
-        ElseIf oPercertage = "95%" Then
+        ElseIf oPercentage = "95%" Then
             oPercent = 95.0
-        ElseIf oPercertage = "96%" Then
+        ElseIf oPercentage = "96%" Then
             oPercent = 96.0
-        ElseIf oPercertage = "97%" Then
+        ElseIf oPercentage = "97%" Then
             oPercent = 97.0
-        ElseIf oPercertage = "98%" Then
+        ElseIf oPercentage = "98%" Then
             oPercent = 98.0
-        ElseIf oPercertage = "99%" Then
+        ElseIf oPercentage = "99%" Then
             oPercent = 99.0
-        ElseIf oPercertage = "99.5%" Then
+        ElseIf oPercentage = "99.5%" Then
             ' The D suffix makes these Decimal literals, so values such as 99.995 are stored
             ' exactly.
             oPercent = 99.5D
-        ElseIf oPercertage = "99.9%" Then
+        ElseIf oPercentage = "99.9%" Then
             oPercent = 99.9D
-        ElseIf oPercertage = "99.95%" Then
+        ElseIf oPercentage = "99.95%" Then
             oPercent = 99.95D
-        ElseIf oPercertage = "99.99%" Then
+        ElseIf oPercentage = "99.99%" Then
             oPercent = 99.99D
-        ElseIf oPercertage = "99.995%" Then
+        ElseIf oPercentage = "99.995%" Then
             oPercent = 99.995D
-        ElseIf oPercertage = "99.999%" Then
+        ElseIf oPercentage = "99.999%" Then
             oPercent = 99.999D
         End If
     End Sub
