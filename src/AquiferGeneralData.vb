@@ -30,15 +30,15 @@ Public Class AquiferGeneralData
         Return previous
     End Function
 
-    Private Sub tbDischarge_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDischarge.Validating
+    Private Sub tbDischarge_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDischarge.Validating
         oDischarge = PositiveEntry(tbDischarge, oDischarge)
     End Sub
 
-    Private Sub tbPorosity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbPorosity.Validating
+    Private Sub tbPorosity_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbPorosity.Validating
         oPorosity = PositiveEntry(tbPorosity, oPorosity)
     End Sub
 
-    Private Sub tbDensity_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDensity.Validating
+    Private Sub tbDensity_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDensity.Validating
         oDensity = PositiveEntry(tbDensity, oDensity)
     End Sub
 

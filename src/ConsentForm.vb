@@ -51,10 +51,9 @@ Public Class ConsentForm
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this runs on form Load. The label auto-sizes and does not wrap, so the
-    ''' vbCrLf breaks set the line layout.
+    ''' The label auto-sizes and does not wrap, so the vbCrLf breaks set the line layout.
     ''' </summary>
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ConsentForm_LoadDisclaimer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         lbDisclaimer.Text = "SITI (Single Inclusion Transport Interface) package (software and all the documentations) is presented on as-is" & vbCrLf &
                            "basis without guaranty or warranty of any kind. Neither Example State Institute, nor any of the" & vbCrLf &
                            "authors and contributors to the SITI package accepts any legal liability or responsibility for the accuracy," & vbCrLf &

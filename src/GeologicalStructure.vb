@@ -10,7 +10,7 @@ Public Class GeologicalStructure
     Public Event GeoComplete()
 
     ' The Following validate test entries
-    Private Sub tblong_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblong.Validating
+    Private Sub tblong_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblong.Validating
         Dim testvalue As Decimal = 0
         Dim tryentry As Exception
         Dim entrybk As Color
@@ -26,7 +26,7 @@ Public Class GeologicalStructure
                     ' A short semiaxis already accepted is checked again, and the ratio updated,
                     ' against the new long one.
                     If oShortIncln > 0 Then
-                        tbShort_TextChanged(tbShort, e)
+                        tbShort_Validating(tbShort, e)
                     End If
                 Else
                     MessageBox.Show("Inclusion's long semiaxis Value is invalid, and must be positive.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -41,7 +41,7 @@ Public Class GeologicalStructure
             oLongIncln = 0
         End If
     End Sub
-    Private Sub tbShort_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbShort.Validating
+    Private Sub tbShort_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbShort.Validating
         Dim testvalue As Decimal = 0
         Dim tryentry As Exception
         Dim entrybk As Color
@@ -104,7 +104,7 @@ Public Class GeologicalStructure
 
     End Sub
 
-    Private Sub cbData_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbRatio.SelectedIndexChanged
+    Private Sub cbRatio_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbRatio.SelectedIndexChanged
         ' The items are the strings "1", "10" and "20", converted here to Integer.
         oSelectedRatio = cbRatio.SelectedItem
     End Sub

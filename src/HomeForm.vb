@@ -662,13 +662,13 @@ Public Class HomeForm
     ''' oGraphData and oTableData are set by a run, and the export buttons only become visible after
     ''' one.
     ''' </summary>
-    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportGraph.Click
+    Private Sub btnExportGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportGraph.Click
         Dim oOutPutObj As New OutPutObj(SimulationNum)
         Dim oFetchOutPut As New FetchOutPut(oOutPutObj)
         oFetchOutPut.ExportMassFluxCumEnd(oGraphData.xCords, oGraphData.yCords, oTitle)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportDataTable.Click
+    Private Sub btnExportDataTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportDataTable.Click
         Dim oOutPutObj As New OutPutObj(SimulationNum)
         Dim oFetchOutPut As New FetchOutPut(oOutPutObj)
         oFetchOutPut.ExportMassFluxFractionsEnd(oTableData.oPercentsColumn, oTableData.oPercentValues, oTitle)

@@ -16,7 +16,7 @@ Public Class InjectionModes
         Star1.ForeColor = If(rbContinuousInjection.Checked, Color.FromArgb(192, 192, 0), Color.LightGray)
     End Sub
 
-    Private Sub tbYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbYear.Validating
+    Private Sub tbYear_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbYear.Validating
         oYear = AquiferGeneralData.PositiveEntry(tbYear, oYear)
     End Sub
 

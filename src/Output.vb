@@ -105,7 +105,7 @@ Public Class OutPut
     ''' Runs on Validating, when focus leaves the box. Zero, negative or non-numeric input shows a
     ''' message and, like empty input, resets oDistance to 0.
     ''' </summary>
-    Private Sub tbDistance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDistance.Validating
+    Private Sub tbDistance_Validating(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDistance.Validating
         Dim dist As Decimal = 0
         If Not String.IsNullOrEmpty(tbDistance.Text) Then
             Try
@@ -219,7 +219,7 @@ Public Class OutPut
 
     End Sub
 
-    Private Sub tbDistance_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDistance.TextChanged
+    Private Sub tbDistance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbDistance.TextChanged
 
     End Sub
 

@@ -38,7 +38,7 @@ Public Class OutputFormat
     ''' This runs on Validated, not on CheckedChanged, so the flags change only when focus leaves
     ''' this button.
     ''' </summary>
-    Private Sub rbCleanupGoal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCleanupGoal.Validated
+    Private Sub rbCleanupGoal_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCleanupGoal.Validated
         If rbCleanupGoal.Checked = True Then
             oCleanUp = True
             oTravel = False
@@ -51,7 +51,7 @@ Public Class OutputFormat
         End If
     End Sub
 
-    Private Sub rbTravelTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTravelTime.Validated
+    Private Sub rbTravelTime_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTravelTime.Validated
         If rbTravelTime.Checked = True Then
             oCleanUp = False
             oTravel = True
@@ -64,7 +64,7 @@ Public Class OutputFormat
         End If
     End Sub
 
-    Private Sub rbTravelTimeCum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTravelTimeCum.Validated
+    Private Sub rbTravelTimeCum_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTravelTimeCum.Validated
         If rbTravelTimeCum.Checked = True Then
             oCleanUp = False
             oTravel = False
@@ -77,7 +77,7 @@ Public Class OutputFormat
         End If
     End Sub
 
-    Private Sub rbStats_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbStats.Validated
+    Private Sub rbStats_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbStats.Validated
         If rbStats.Checked = True Then
             oCleanUp = False
             oTravel = False

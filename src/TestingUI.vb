@@ -148,7 +148,7 @@ Public Class TestingUI
     ''' <summary>
     ''' This handles Validated, so oRatio changes only when focus leaves the box.
     ''' </summary>
-    Private Sub tbRatio_TextChanged(sender As Object, e As System.EventArgs) Handles tbRatio.Validated
+    Private Sub tbRatio_Validated(sender As Object, e As System.EventArgs) Handles tbRatio.Validated
         Dim UserEntry As Decimal = 0
         Dim value2 As Color
         Try
@@ -168,12 +168,12 @@ Public Class TestingUI
         End Try
     End Sub
 
-    Private Sub btnExport_Click(sender As System.Object, e As System.EventArgs) Handles btnExportGraph.Click
+    Private Sub btnExportGraph_Click(sender As System.Object, e As System.EventArgs) Handles btnExportGraph.Click
         Dim SimObj As New OutPutObj(oSimNumber)
         Dim graph As New FetchOutPut(SimObj)
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnExportDataTable.Click
+    Private Sub btnExportDataTable_Click(sender As System.Object, e As System.EventArgs) Handles btnExportDataTable.Click
         Dim SimObj1 As New OutPutObj(oSimNumber)
         Dim graph1 As New FetchOutPut(SimObj1)
     End Sub

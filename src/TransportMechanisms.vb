@@ -63,7 +63,7 @@ Public Class TransportMechanisms
 #Region "Advection Event Procedures"
 
     'event procedure to fill in: inclusion's hydraulic conductivity (K)
-    Private Sub tbAhydra_TextChanged(sender As Object, e As System.EventArgs) Handles tbAhydra.Validating
+    Private Sub tbAhydra_Validating(sender As Object, e As System.EventArgs) Handles tbAhydra.Validating
         Dim val As Decimal = 0.0
         'check to see this is not being left empty
         If Not String.IsNullOrEmpty(tbAhydra.Text) Then
@@ -90,7 +90,7 @@ Public Class TransportMechanisms
     End Sub
 
     'event procedure to fill in: background's horizontal hydraulic conductivity (Khb)
-    Private Sub tbBHydra_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbBHydra.Validating
+    Private Sub tbBHydra_Validating(sender As System.Object, e As System.EventArgs) Handles tbBHydra.Validating
         Dim val As Decimal = 0.0
         'check to see this is not being left empty
         If Not String.IsNullOrEmpty(tbBHydra.Text) Then
@@ -224,7 +224,7 @@ Public Class TransportMechanisms
             tbDiff.BackColor = Color.Yellow
         End If
     End Sub
-    Private Sub tbDiff_TextChanged(sender As Object, e As System.EventArgs) Handles tbDiff.Validating
+    Private Sub tbDiff_Validating(sender As Object, e As System.EventArgs) Handles tbDiff.Validating
         Dim val As Decimal = 0.0
         'check to see this is not being left empty
         If Not String.IsNullOrEmpty(tbDiff.Text) Then
@@ -302,7 +302,7 @@ Public Class TransportMechanisms
         End If
     End Sub
 
-    Private Sub tbSop_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbSop.Validating
+    Private Sub tbSop_Validating(sender As System.Object, e As System.EventArgs) Handles tbSop.Validating
         'check to see this is not being left empty
         If Not String.IsNullOrEmpty(tbSop.Text) Then
             Try
@@ -367,7 +367,7 @@ Public Class TransportMechanisms
         End If
     End Sub
 
-    Private Sub tbBackSop_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbBackSop.Validating
+    Private Sub tbBackSop_Validating(sender As System.Object, e As System.EventArgs) Handles tbBackSop.Validating
         'update the value when the user changes it
         If Not String.IsNullOrEmpty(tbBackSop.Text) Then
             Try

@@ -26,16 +26,16 @@ Public Class WidePlume
 
     End Sub
 
-    Private Sub tbCrossArea_TextChanged_1(sender As System.Object, e As System.EventArgs) Handles tbCrossArea.TextChanged
+    Private Sub tbCrossArea_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbCrossArea.TextChanged
         ' Any edit disables Complete until Calculate Fraction succeeds again.
         btComplete.Enabled = False
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles Validating, so it runs when focus leaves the box. oCrossArea
-    ''' is reset to 0 first, so empty, non-numeric or non-positive text always leaves it at 0.
+    ''' Runs when focus leaves the box. oCrossArea is reset to 0 first, so empty, non-numeric or
+    ''' non-positive text always leaves it at 0.
     ''' </summary>
-    Private Sub tbCrossArea_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCrossArea.Validating
+    Private Sub tbCrossArea_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbCrossArea.Validating
         Dim val As Decimal = 0
         oCrossArea = 0
         If Not String.IsNullOrEmpty(tbCrossArea.Text) Then
