@@ -39,25 +39,25 @@ Public Class ExcelMasterSheet
 
         Dim i As Integer
 
-        Dim Rwall As Decimal = 0
+        Dim rowNum As Decimal = 0
 
         ' Maps the percentile to a sheet row, e.g. 99.9 reads row 9. Decimal comparison is exact,
         ' so 99.90 matches but 99.89 does not.
         Select Case oPercent
             Case 85
-                Rwall = 5
+                rowNum = 5
             Case 90
-                Rwall = 6
+                rowNum = 6
             Case 95
-                Rwall = 7
+                rowNum = 7
             Case 99
-                Rwall = 8
+                rowNum = 8
             Case 99.9D
-                Rwall = 9
+                rowNum = 9
             Case 99.99D
-                Rwall = 10
+                rowNum = 10
             Case 100
-                Rwall = 11
+                rowNum = 11
         End Select
 
         i = 2
@@ -65,14 +65,14 @@ Public Class ExcelMasterSheet
         ' Scans columns 2 to 100, and every matching column raises its own message box; the last
         ' match is returned. A percentile with no row leaves the result at zero.
         For i = 2 To 100
-            If Rwall > 0 _
+            If rowNum > 0 _
                 AndAlso oAbRatio = xlsheet.Cells(1, i).value _
                 AndAlso oKikbRatio = xlsheet.Cells(2, i).value _
                 AndAlso oPecletNumber = xlsheet.Cells(3, i).value _
                 AndAlso oRiRbRatio = xlsheet.Cells(4, i).value Then
 
-                MsgBox(xlsheet.Cells(Rwall, i).value)
-                result = xlsheet.Cells(Rwall, i).value
+                MsgBox(xlsheet.Cells(rowNum, i).value)
+                result = xlsheet.Cells(rowNum, i).value
 
             End If
         Next

@@ -680,29 +680,29 @@ Public Class HomeForm
         Dim gInput As Decimal
         Dim iporosity As Decimal = oAqui.oPorosity
         Dim iSpecDischarge As Decimal = oAqui.oDischarge
-        Dim inclusionRatio As Decimal = oGeo.oLongIncln
+        Dim longSemiaxis As Decimal = oGeo.oLongIncln
         ' The aspect ratio is rounded to a whole number before use.
         Dim iABRatio As Integer = CType(oGeo.oSelectedRatio, Integer)
-        Dim oVariance As Decimal = oTrans.oAdvSelectedRatio
-        Dim oVarianceActual As Decimal = oTrans.PopulateComparison()
+        Dim advRatio As Decimal = oTrans.oAdvSelectedRatio
+        Dim kvbKhbRatio As Decimal = oTrans.PopulateComparison()
         ' For ratio 1, g = (1 - k) / (1 + k / 2) and flux = q × (1 - g), with k the selected
         ' advection ratio. For example, k = 4 gives g = -1 and a flux of 2q.
         If iABRatio = 1 Then
-            gInput = (1 - oVariance) / (1 + (oVariance / 2))
+            gInput = (1 - advRatio) / (1 + (advRatio / 2))
             ogFlux = iSpecDischarge * (1 - gInput)
         Else
             ' rValue must be smaller than the long semiaxis. Otherwise Math.Sqrt returns NaN and
             ' the conversion to Decimal throws.
-            Dim aRatio As Decimal = CType(inclusionRatio / iABRatio, Decimal)
-            Dim rValue As Decimal = CType(aRatio * Math.Sqrt(CType(1 / oVarianceActual, Double)), Decimal)
-            Dim rowBar As Decimal = CType(Math.Sqrt(CType((inclusionRatio * inclusionRatio - rValue * rValue) / (inclusionRatio * inclusionRatio), Double)), Decimal)
-            Dim eta As Decimal = CType(Math.Sqrt(CType((rValue * rValue) / (inclusionRatio * inclusionRatio - rValue * rValue), Double)), Decimal)
+            Dim shortSemiaxis As Decimal = CType(longSemiaxis / iABRatio, Decimal)
+            Dim rValue As Decimal = CType(shortSemiaxis * Math.Sqrt(CType(1 / kvbKhbRatio, Double)), Decimal)
+            Dim rowBar As Decimal = CType(Math.Sqrt(CType((longSemiaxis * longSemiaxis - rValue * rValue) / (longSemiaxis * longSemiaxis), Double)), Decimal)
+            Dim eta As Decimal = CType(Math.Sqrt(CType((rValue * rValue) / (longSemiaxis * longSemiaxis - rValue * rValue), Double)), Decimal)
             Dim zBar As Decimal = CType(Math.Sqrt(CType(1 - rowBar * rowBar, Double)) / CType(2 * rowBar * rowBar * rowBar, Double), Decimal)
             Dim gW As Decimal = CType(zBar * (Math.Atan(CType(1 / (eta), Double)) - CType(((eta) / ((eta * eta + 1))), Double)), Decimal)
-            ogFlux = (oVariance * iSpecDischarge) / (1 + gW * (oVariance - 1))
+            ogFlux = (advRatio * iSpecDischarge) / (1 + gW * (advRatio - 1))
         End If
         ' Scales by π × a × (a / ratio). With flux 0.2, a 2 and ratio 1 the result is about 2.513.
-        oOutPutFlux = CType(ogFlux * Math.PI * inclusionRatio * inclusionRatio / iABRatio, Decimal)
+        oOutPutFlux = CType(ogFlux * Math.PI * longSemiaxis * longSemiaxis / iABRatio, Decimal)
         Return oOutPutFlux
     End Function
     Public Sub Graph(ByVal xCords As List(Of Decimal), ByVal yCords As List(Of Decimal))

@@ -207,15 +207,15 @@ Public Class TestingUI
         ' - r) + y*r, all at or below zero uses y*r, and a range that crosses zero applies each
         ' rule to its own side. oRatio stays 0 until a positive ratio passes validation.
         If graph1.xCords.Item(0) >= 0 Then
-            Dim a, newPercent1 As Integer
+            Dim a, row As Integer
 
             For a = 0 To graph1.yCords.Count - 1
                 ' This maps [0,1] onto [1 - r, 1]. With r = 0.5, y = 0.4 becomes 0.5 + 0.2 = 0.7.
                 graph1.yCords.Item(a) = (1 - oRatio) + (graph1.yCords.Item(a) * oRatio)
 
             Next
-            For newPercent1 = 0 To graph1.oPercentsColumn.Count - 1
-                graph1.oPercentsColumn.Item(newPercent1) = (1 - oRatio) + (CDec(graph1.oPercentsColumn.Item(newPercent1)) * oRatio)
+            For row = 0 To graph1.oPercentsColumn.Count - 1
+                graph1.oPercentsColumn.Item(row) = (1 - oRatio) + (CDec(graph1.oPercentsColumn.Item(row)) * oRatio)
 
             Next
 
@@ -226,14 +226,14 @@ Public Class TestingUI
             graph1.yCords.Insert(1, 1 - oRatio)
 
         ElseIf graph1.xCords.Item(graph1.xCords.Count - 1) <= 0 Then
-            Dim b1, newPercentv2 As Integer
+            Dim b1, row As Integer
             For b1 = 0 To graph1.yCords.Count - 1
                 ' This maps [0,1] onto [0, r]. With r = 0.5, y = 0.4 becomes 0.2.
                 graph1.yCords.Item(b1) = graph1.yCords.Item(b1) * oRatio
 
             Next
-            For newPercentv2 = 0 To graph1.oPercentsColumn.Count - 1
-                graph1.oPercentsColumn.Item(newPercentv2) = CDec(graph1.oPercentsColumn.Item(newPercentv2)) * oRatio
+            For row = 0 To graph1.oPercentsColumn.Count - 1
+                graph1.oPercentsColumn.Item(row) = CDec(graph1.oPercentsColumn.Item(row)) * oRatio
 
             Next
 
@@ -243,12 +243,12 @@ Public Class TestingUI
             graph1.xCords.Add(0)
             graph1.yCords.Add(1)
         ElseIf graph1.xCords.Item(0) < 0 And graph1.xCords.Item(graph1.xCords.Count - 1) > 0 Then
-            Dim oZeroPercentValue, c, d, newPoint As Integer
+            Dim firstPositiveIndex, c, d, row As Integer
             ' This finds the first strictly positive x. Its index is at least 1 because x(0) < 0,
             ' so index - 1 below is valid. Points with x exactly 0 are left unscaled.
             For c = 0 To graph1.xCords.Count - 1
                 If graph1.xCords.Item(c) > 0 Then
-                    oZeroPercentValue = c
+                    firstPositiveIndex = c
                     Exit For
                 End If
             Next
@@ -261,20 +261,20 @@ Public Class TestingUI
             Next
             ' The loop runs backwards so RemoveAt does not shift rows still to be visited. Rows
             ' with a count of zero or less are dropped from both lists.
-            For newPoint = graph1.oPercentsColumn.Count - 1 To 0 Step -1
-                If graph1.oPercentValues.Item(newPoint) > 0 Then
-                    graph1.oPercentsColumn.Item(newPoint) = (1 - oRatio) + (CDec(graph1.oPercentsColumn.Item(newPoint)) * oRatio)
+            For row = graph1.oPercentsColumn.Count - 1 To 0 Step -1
+                If graph1.oPercentValues.Item(row) > 0 Then
+                    graph1.oPercentsColumn.Item(row) = (1 - oRatio) + (CDec(graph1.oPercentsColumn.Item(row)) * oRatio)
                 Else
-                    graph1.oPercentsColumn.RemoveAt(newPoint)
-                    graph1.oPercentValues.RemoveAt(newPoint)
+                    graph1.oPercentsColumn.RemoveAt(row)
+                    graph1.oPercentValues.RemoveAt(row)
                 End If
             Next
             ' Two x = 0 points go before the first positive x: the first takes the y of the point
             ' just before it, and the second is 1 - r higher.
-            graph1.xCords.Insert(oZeroPercentValue, 0)
-            graph1.yCords.Insert(oZeroPercentValue, graph1.yCords.Item(oZeroPercentValue - 1))
-            graph1.xCords.Insert(oZeroPercentValue + 1, 0)
-            graph1.yCords.Insert(oZeroPercentValue + 1, graph1.yCords.Item(oZeroPercentValue) + (1 - oRatio))
+            graph1.xCords.Insert(firstPositiveIndex, 0)
+            graph1.yCords.Insert(firstPositiveIndex, graph1.yCords.Item(firstPositiveIndex - 1))
+            graph1.xCords.Insert(firstPositiveIndex + 1, 0)
+            graph1.yCords.Insert(firstPositiveIndex + 1, graph1.yCords.Item(firstPositiveIndex) + (1 - oRatio))
 
         End If
         oGraphData = New GraphData(graph1.xCords, graph1.yCords)

@@ -384,7 +384,7 @@ Public Class TransportMechanisms
         'update the value when the user changes it
         If e.KeyCode = Keys.Enter Then
             ' This path accepts negative Kdb, and the check below then leaves oRb unchanged.
-            Input_oShortIncln()
+            Input_oKdb()
 
             If oKdb >= 0 And iBulkDensity > 0 And iPorosity > 0 Then
                 oRb = 1 + (oKdb * iBulkDensity) / (iPorosity)
@@ -397,7 +397,7 @@ Public Class TransportMechanisms
             End If
         End If
     End Sub
-    Private Sub Input_oShortIncln()
+    Private Sub Input_oKdb()
         Dim val As Decimal = 0.0
         If Not String.IsNullOrEmpty(tbBackSop.Text) Then
             Try
