@@ -109,7 +109,6 @@ Public Class ContinuousInjection
 	Private Function WriteDuration() As Boolean
 		
 		Dim oValidate As Boolean = True
-		Dim oSimulationNumber As Integer = 0
 		Dim oModelRetardationFactor As Decimal = 0
 		' The factor is 1 only when the model retardation is exactly 1. Any other value, including
 		' 0, gives 20.
@@ -161,8 +160,6 @@ Public Class ContinuousInjection
 	End Function
 	
 	Private Sub CopyActionFiles()
-        Dim oSimulationNumber As Integer = 0
-        ' The source folder uses the field Me.oSimulationNumber, not the local zero above.
         Dim oSourcePath As String = String.Format("{0}\{1}\{2}\{3}", oCurDir, "ContinuousInjection", "InstantaneousData", Me.oSimulationNumber)
 
         Dim oActionPath As String = String.Format("{0}\{1}\", oCurDir, "ContinuousInjection")
@@ -170,8 +167,8 @@ Public Class ContinuousInjection
 		Dim oResidualsPath As String = String.Format("{0}\{1}", oActionPath, "residuals.zip")
 		
 		' Files an earlier run left behind are overwritten.
-		File.Copy(String.Format("{0}\{1}", oSourcePath, "input.dat"), String.Format("{0}\{1}", oActionPath, "input.dat"), True)
-		File.Copy(String.Format("{0}\{1}", oSourcePath, "residuals.zip"), String.Format("{0}\{1}", oActionPath, "residuals.zip"), True)
+		File.Copy(String.Format("{0}\{1}", oSourcePath, "input.dat"), oInputPath, True)
+		File.Copy(String.Format("{0}\{1}", oSourcePath, "residuals.zip"), oResidualsPath, True)
 	End Sub
 	
 	Private Function CheckInputAndResiduals() As Boolean
@@ -196,8 +193,6 @@ Public Class ContinuousInjection
 	
 	Private Sub UnzipFile()
 		
-		Dim oSimulationNumber As Integer = 0
-		Dim oActionPath As String = String.Format("{0}\{1}\", oCurDir, "ContinuousInjection")
 		' The batch runs from the current directory, so it must be ContinuousInjection when Shell
 		' starts it.
 		ChDir(String.Format("{0}\{1}", oCurDir, "ContinuousInjection"))

@@ -60,8 +60,6 @@ Public Class ExcelMasterSheet
                 rowNum = 11
         End Select
 
-        i = 2
-
         ' Scans columns 2 to 100, and every matching column raises its own message box; the last
         ' match is returned. A percentile with no row leaves the result at zero.
         For i = 2 To 100

@@ -55,7 +55,6 @@ Public Class FetchOutPut
         Dim excelObj As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
         Dim workbook As Workbook = excelObj.Workbooks.Open(sFilePath)
         Dim worksheet As Worksheet = DirectCast(workbook.Worksheets("Data"), Worksheet)
-        Dim x As Integer = 0
         Dim colNum As Integer = 0
 
         ' One column per run after a label column. Run 1 is in column 2 and run 2999 in column
@@ -343,9 +342,7 @@ Public Class FetchOutPut
         saveFileDialog1.FileName = "Report"
         saveFileDialog1.Filter = "Excel (*.xls) |*.xls"
 
-        Dim diaLogues As DialogResult = saveFileDialog1.ShowDialog()
-
-        If diaLogues = System.Windows.Forms.DialogResult.OK Then
+        If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
                 If saveFileDialog1.FileName <> "" AndAlso saveFileDialog1.CheckPathExists Then
                     sPath = saveFileDialog1.FileName

@@ -12,17 +12,14 @@ Public Class GeologicalStructure
     ' The Following validate test entries
     Private Sub tblong_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblong.Validating
         Dim testvalue As Decimal = 0
-        Dim tryentry As Exception
-        Dim entrybk As Color
 
         If Not String.IsNullOrEmpty(tblong.Text) Then
             Try
                 testvalue = CDec(tblong.Text)
                 If testvalue > 0 Then
                     oLongIncln = testvalue
-                    ' entrybk is never assigned, so this sets Color.Empty, which restores the
-                    ' default background after an earlier yellow warning.
-                    tblong.BackColor = entrybk
+                    ' Color.Empty restores the default background after an earlier yellow warning.
+                    tblong.BackColor = Color.Empty
                     ' A short semiaxis already accepted is checked again, and the ratio updated,
                     ' against the new long one.
                     If oShortIncln > 0 Then
@@ -32,7 +29,7 @@ Public Class GeologicalStructure
                     MessageBox.Show("Inclusion's long semiaxis Value is invalid, and must be positive.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     tblong.BackColor = Color.Yellow
                 End If
-            Catch tryentry
+            Catch ex As Exception
                 ' A rejected or unparsable entry keeps the previous stored value; only an empty
                 ' box resets it to zero.
                 MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -43,8 +40,6 @@ Public Class GeologicalStructure
     End Sub
     Private Sub tbShort_Validating(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbShort.Validating
         Dim testvalue As Decimal = 0
-        Dim tryentry As Exception
-        Dim entrybk As Color
 
         If Not String.IsNullOrEmpty(tbShort.Text) Then
             Try
@@ -53,7 +48,7 @@ Public Class GeologicalStructure
                 ' while the long box is empty every short entry is rejected.
                 If testvalue > 0 And testvalue <= oLongIncln Then
                     oShortIncln = testvalue
-                    tbShort.BackColor = entrybk
+                    tbShort.BackColor = Color.Empty
 
                     If oLongIncln > 0 And oShortIncln > 0 Then
                         ' For example a = 5 and b = 2 give 2.5000.
@@ -64,7 +59,7 @@ Public Class GeologicalStructure
                     MessageBox.Show("Inclusion's short semiaxis value is invalid. " & vbCrLf & "Value must be positive and smaller than long semiaxis.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     tbShort.BackColor = Color.Yellow
                 End If
-            Catch tryentry
+            Catch ex As Exception
                 MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
@@ -87,7 +82,6 @@ Public Class GeologicalStructure
 
     Private Sub Input_oShortIncln()
         Dim testvalue As Decimal = 0
-        Dim tryentry As Exception
 
         If Not String.IsNullOrEmpty(tbShort.Text) Then
             Try
@@ -95,7 +89,7 @@ Public Class GeologicalStructure
                 If testvalue > 0 And testvalue <= oLongIncln Then
                     oShortIncln = testvalue
                 End If
-            Catch tryentry
+            Catch ex As Exception
                 MessageBox.Show("Invalid entry. Please retry.", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else

@@ -253,7 +253,6 @@ Public Class HomeForm
         ' zero discharge makes the Double result infinite, so the conversion to Decimal throws
         ' into the Catch.
         Try
-            Dim resultTv As Decimal = oOutPut.oDistance  ' pore volume
             ' Pore-volume counts need no conversion and skip the semiaxis check.
             If oOutPut.oFirstVolume = True Then
                 factor = 1
@@ -304,7 +303,7 @@ Public Class HomeForm
         Dim dTop As Decimal = 0
 
         Try
-            Dim resultTv As Decimal = oOutPut.oDistance  ' pore volume
+            Dim distance As Decimal = oOutPut.oDistance
 
             ' First-format options keep the fetched x origin. Second-format options shift x by
             ' distance / (0.75 × long semiaxis), e.g. 30 / (0.75 × 2) = 20.
@@ -321,17 +320,17 @@ Public Class HomeForm
                 dTop = 0
 
             ElseIf oOutPut.oSecondVolume Then
-                dTop = CType(resultTv / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
+                dTop = CType(distance / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
 
             ElseIf oOutPut.oSecondDays Then
 
-                dTop = CType(resultTv / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
+                dTop = CType(distance / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
 
             ElseIf oOutPut.oSecondYears Then
-                dTop = CType(resultTv / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
+                dTop = CType(distance / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
 
             ElseIf oOutPut.oSecondGW Then
-                dTop = CType(resultTv / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
+                dTop = CType(distance / ((3 / 4) * CType(oGeo.oLongIncln, Double)), Decimal)
             End If
 
         Catch ex As Exception
@@ -347,32 +346,32 @@ Public Class HomeForm
         ' shows.
         If oInject.oContinuousInjection Then
             oSimulationObj = New SimulationObj( _
-                                CType(oTrans.oVariance, Decimal), _
-                                CType(oGeo.oSelectedRatio, Decimal), _
-                                CType(oTrans.oAdvSelectedRatio, Decimal), _
+                                oTrans.oVariance, _
+                                oGeo.oSelectedRatio, _
+                                oTrans.oAdvSelectedRatio, _
                                 oTrans.oDiffSelectedRatio, _
-                               CType(oTrans.oSopSelectedRatio, Decimal), _
+                               oTrans.oSopSelectedRatio, _
                                True, _
-                                CType(oInject.rbFlushingMode.Checked, Boolean))
+                                oInject.rbFlushingMode.Checked)
 
         Else
             oSimulationObj = New SimulationObj( _
-                                         CType(oTrans.oVariance, Decimal), _
-                                         CType(oGeo.oSelectedRatio, Decimal), _
-                                         CType(oTrans.oAdvSelectedRatio, Decimal), _
+                                         oTrans.oVariance, _
+                                         oGeo.oSelectedRatio, _
+                                         oTrans.oAdvSelectedRatio, _
                                          oTrans.oDiffSelectedRatio, _
-                                        CType(oTrans.oSopSelectedRatio, Decimal), _
-                                        CType(oInject.rbInstantaneousInjection.Checked, Boolean), _
-                                         CType(oInject.rbFlushingMode.Checked, Boolean))
+                                        oTrans.oSopSelectedRatio, _
+                                        oInject.rbInstantaneousInjection.Checked, _
+                                         oInject.rbFlushingMode.Checked)
 
         End If
         Dim oFetchSimulationNum As New FetchSimulationNum(oSimulationObj)
-        SimulationNum = CType(oFetchSimulationNum.Action(), Integer)
+        SimulationNum = oFetchSimulationNum.Action()
     End Sub
 
     Private Function CheckCrossArea() As Boolean
         Dim validated As Boolean = False
-        If oCArea = 0 Or oCArea = 0 Then
+        If oCArea = 0 Then
             MessageBox.Show(String.Format("Please enter a value for cross-sectional area of the wider plume."), "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             validated = True
@@ -422,11 +421,11 @@ Public Class HomeForm
         ' Skipped for the first pore-volume output, whose factor is fixed at 1. oTrans.oRb then
         ' keeps its earlier value.
         If oOutPut.rbFirstVolume.Checked = False Then
-            Dim oRb As Decimal = CType(0, Decimal)
+            Dim oRb As Decimal = 0
             If oTrans.oKdb >= 0 AndAlso oAqui.oDensity > 0 AndAlso oAqui.oPorosity > 0 Then
                 ' Retardation factor Rb = 1 + Kd × bulk density / porosity, e.g. 1 + 0.5 × 1.6 /
                 ' 0.4 = 3. Porosity must be positive because it is the divisor.
-                oRb = CType(1 + ((oTrans.oKdb * oAqui.oDensity) / (oAqui.oPorosity)), Decimal)
+                oRb = 1 + ((oTrans.oKdb * oAqui.oDensity) / (oAqui.oPorosity))
                 oTrans.oRb = oRb
             Else
                 validated = False
@@ -475,13 +474,13 @@ Public Class HomeForm
     Private Sub ContinuousCheckExecution()
         If oInject.oContinuousInjection = True Then
             Dim oContinuousInjection As New ContinuousInjection( _
-                               CType(oInject.oYear, Decimal), _
+                               oInject.oYear, _
                                SimulationNum, _
-                               CType(oAqui.oDischarge, Decimal), _
-                               CType(oAqui.oPorosity, Decimal), _
-                               CType(oGeo.oLongIncln, Decimal), _
-                                CType(oTrans.oRb, Decimal), _
-                                CType(oTrans.oSopSelectedRatio, Decimal) _
+                               oAqui.oDischarge, _
+                               oAqui.oPorosity, _
+                               oGeo.oLongIncln, _
+                                oTrans.oRb, _
+                                oTrans.oSopSelectedRatio _
                                 )
             ' clean files
             CleanExecutedFiles()
@@ -507,7 +506,7 @@ Public Class HomeForm
     Public Sub YesAction()
         Dim oOutPutObj As New OutPutObj(SimulationNum)
         Dim oFetchOutPut As FetchOutPut
-        Dim resultRatio As Decimal = CType(0, Decimal)
+        Dim resultRatio As Decimal = 0
         If oGeo.oLongIncln > 0 Then
             resultRatio = oPlume.resultRatio
         Else
@@ -675,14 +674,12 @@ Public Class HomeForm
     End Sub
 
     Public Function GetInclusionFlux() As Decimal
-        Dim oOutPutFlux As Decimal = CType(0, Decimal)
-        Dim ogFlux As Decimal = CType(0, Decimal)
+        Dim oOutPutFlux As Decimal = 0
+        Dim ogFlux As Decimal = 0
         Dim gInput As Decimal
-        Dim iporosity As Decimal = oAqui.oPorosity
         Dim iSpecDischarge As Decimal = oAqui.oDischarge
         Dim longSemiaxis As Decimal = oGeo.oLongIncln
-        ' The aspect ratio is rounded to a whole number before use.
-        Dim iABRatio As Integer = CType(oGeo.oSelectedRatio, Integer)
+        Dim iABRatio As Integer = oGeo.oSelectedRatio
         Dim advRatio As Decimal = oTrans.oAdvSelectedRatio
         Dim kvbKhbRatio As Decimal = oTrans.PopulateComparison()
         ' For ratio 1, g = (1 - k) / (1 + k / 2) and flux = q × (1 - g), with k the selected
@@ -693,7 +690,7 @@ Public Class HomeForm
         Else
             ' rValue must be smaller than the long semiaxis. Otherwise Math.Sqrt returns NaN and
             ' the conversion to Decimal throws.
-            Dim shortSemiaxis As Decimal = CType(longSemiaxis / iABRatio, Decimal)
+            Dim shortSemiaxis As Decimal = longSemiaxis / iABRatio
             Dim rValue As Decimal = CType(shortSemiaxis * Math.Sqrt(CType(1 / kvbKhbRatio, Double)), Decimal)
             Dim rowBar As Decimal = CType(Math.Sqrt(CType((longSemiaxis * longSemiaxis - rValue * rValue) / (longSemiaxis * longSemiaxis), Double)), Decimal)
             Dim eta As Decimal = CType(Math.Sqrt(CType((rValue * rValue) / (longSemiaxis * longSemiaxis - rValue * rValue), Double)), Decimal)
@@ -712,7 +709,6 @@ Public Class HomeForm
         End If
         'xCords and yCords contains the values to be plotted.
 
-        ' 1. assign factor
         Dim flux As Decimal = GetInclusionFlux()
         Dim i As Integer
         For i = 0 To xCords.Count - 1
@@ -850,7 +846,7 @@ Public Class HomeForm
             Dim j As Integer
             Dim PercentConvert As Decimal
             For j = 0 To Percents.Count - 1
-                PercentConvert = CType(CType(Format(CType(Percents.Item(j), Double) * 100, "#.#####"), Decimal), Decimal)
+                PercentConvert = CType(Format(CType(Percents.Item(j), Double) * 100, "#.#####"), Decimal)
                 returningTable.Rows.Add(String.Format("{0}{1}", PercentConvert, "%"), Values.Item(j))
             Next
         End If

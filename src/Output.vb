@@ -96,7 +96,7 @@ Public Class OutPut
     End Sub
     Private Sub rbSecond_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSecond.CheckedChanged
         PopOptions()
-        Star1.ForeColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Star1.ForeColor = Color.FromArgb(192, 192, 0)
 
     End Sub
 

@@ -125,16 +125,14 @@ Public Class TestingUI
 
     Private Sub tbSimNum_TextChanged(sender As Object, e As System.EventArgs) Handles tbSimNum.TextChanged
         Dim UserEntry As Decimal = 0
-        Dim value1 As Color
         Try
             If Not String.IsNullOrEmpty(tbSimNum.Text) Then
                 UserEntry = CDec(tbSimNum.Text)
                 If UserEntry > 0 Then
                     ' CInt rounds half to even, so 2.5 stores 2.
                     oSimNumber = CInt(UserEntry)
-                    ' An unset Color is Color.Empty, which returns the box to its default
-                    ' background.
-                    tbSimNum.BackColor = value1
+                    ' Color.Empty returns the box to its default background.
+                    tbSimNum.BackColor = Color.Empty
                 Else
                     MessageBox.Show("Simulation Number must be positive!", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     tbSimNum.BackColor = Color.Yellow
@@ -150,13 +148,12 @@ Public Class TestingUI
     ''' </summary>
     Private Sub tbRatio_Validated(sender As Object, e As System.EventArgs) Handles tbRatio.Validated
         Dim UserEntry As Decimal = 0
-        Dim value2 As Color
         Try
             If Not String.IsNullOrEmpty(tbRatio.Text) Then
                 UserEntry = CDec(tbRatio.Text)
                 If UserEntry > 0 Then
                     oRatio = UserEntry
-                    tbRatio.BackColor = value2
+                    tbRatio.BackColor = Color.Empty
 
                 Else
                     MessageBox.Show("Ratio must be positive!", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
